@@ -35,7 +35,7 @@ Public Class Form1
             arrLable.Add(lstColors.Items.Item(i))
         Next
 
-        If arrLable.Contains(txtSearch.Text) Then
+        If arrLable.Contains(Trim(txtSearch.Text)) Then
             lstColors.SetSelected(arrLable.IndexOf(Trim(txtSearch.Text)), True)
         Else
             MessageBox.Show("The search term " + Chr(34) + Trim(txtSearch.Text) + Chr(34) + " was not found.")
