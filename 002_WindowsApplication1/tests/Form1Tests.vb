@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 'Shows the real Form1 and clicks its buttons, reaching the controls by their designer names.
 Public Class Form1Tests
     Implements IDisposable
@@ -19,7 +17,8 @@ Public Class Form1Tests
         form.Dispose()
     End Sub
 
-    'Keeps the text of each message box that a click shows, and closes it.
+    'Keeps the text of each message box that a click shows, and closes it. Under Mono a message box is
+    'a form of its own, and its internal UIAMessage holds the text.
     Private Sub CloseMessages(sender As Object, e As EventArgs)
         For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(open) TypeOf open IsNot Form1).ToList()
             messages.Add(CStr(box.GetType().GetProperty("UIAMessage", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
@@ -47,6 +46,7 @@ Public Class Form1Tests
         Find(Of Button)("btnSearch").PerformClick()
     End Sub
 
+    'Raises the box's KeyDown as a press of Enter in it does.
     Private Sub PressEnter(box As String)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(Of TextBox)(box), {New KeyEventArgs(Keys.Enter)})
     End Sub
