@@ -5,15 +5,15 @@ Public Class Form1
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        Dim arrLable As New ArrayList
+        Dim arrItems As New ArrayList
         For i As Integer = 0 To lstColors.Items.Count - 1
-            arrLable.Add(lstColors.Items.Item(i))
+            arrItems.Add(lstColors.Items.Item(i))
         Next
         ' In Visual Basic an empty string equals Nothing, so blank input adds nothing, while
         ' whitespace-only input is still added.
         If txtAdd.Text = Nothing Then
 
-        ElseIf arrLable.Contains(txtAdd.Text) Then
+        ElseIf arrItems.Contains(txtAdd.Text) Then
             MessageBox.Show("The list already has " + Chr(34) + txtAdd.Text + Chr(34) + " as an entry.")
         Else
             lstColors.Items.Add(txtAdd.Text)
@@ -30,13 +30,13 @@ Public Class Form1
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        Dim arrLable As New ArrayList
+        Dim arrItems As New ArrayList
         For i As Integer = 0 To lstColors.Items.Count - 1
-            arrLable.Add(lstColors.Items.Item(i))
+            arrItems.Add(lstColors.Items.Item(i))
         Next
 
-        If arrLable.Contains(Trim(txtSearch.Text)) Then
-            lstColors.SetSelected(arrLable.IndexOf(Trim(txtSearch.Text)), True)
+        If arrItems.Contains(Trim(txtSearch.Text)) Then
+            lstColors.SetSelected(arrItems.IndexOf(Trim(txtSearch.Text)), True)
         Else
             MessageBox.Show("The search term " + Chr(34) + Trim(txtSearch.Text) + Chr(34) + " was not found.")
         End If
