@@ -45,10 +45,9 @@ Public Class Form1
 
     Private Sub txt_enterkeypressed(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown, txtAdd.KeyDown
         If e.KeyValue = Keys.Enter Then
-            Dim btn As TextBox = DirectCast(sender, TextBox)
             ' Dispatch goes by control Name, so renaming either text box in the designer silently
             ' stops Enter from triggering its button.
-            Select Case btn.Name
+            Select Case DirectCast(sender, TextBox).Name
                 Case "txtSearch"
                     btnSearch.PerformClick()
                 Case "txtAdd"
