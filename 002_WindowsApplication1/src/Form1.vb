@@ -14,7 +14,7 @@ Public Class Form1
         If txtAdd.Text = Nothing Then
 
         ElseIf arrItems.Contains(txtAdd.Text) Then
-            MessageBox.Show("The list already has " + Chr(34) + txtAdd.Text + Chr(34) + " as an entry.")
+            MessageBox.Show("The list already has " + ControlChars.Quote + txtAdd.Text + ControlChars.Quote + " as an entry.")
         Else
             lstColors.Items.Add(txtAdd.Text)
         End If
@@ -38,7 +38,7 @@ Public Class Form1
         If arrItems.Contains(Trim(txtSearch.Text)) Then
             lstColors.SetSelected(arrItems.IndexOf(Trim(txtSearch.Text)), True)
         Else
-            MessageBox.Show("The search term " + Chr(34) + Trim(txtSearch.Text) + Chr(34) + " was not found.")
+            MessageBox.Show("The search term " + ControlChars.Quote + Trim(txtSearch.Text) + ControlChars.Quote + " was not found.")
         End If
         txtSearch.Focus()
     End Sub
