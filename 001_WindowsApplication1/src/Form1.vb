@@ -24,7 +24,7 @@ Public Class Form1
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
-        'remove sting from lstBox at the selected index using RemoveAt Method
+        'remove string from lstBox at the selected index using RemoveAt Method
         If lstColors.SelectedIndex >= 0 Then
             ' SelectedIndex is -1 with nothing selected, which RemoveAt rejects.
             lstColors.Items.RemoveAt(lstColors.SelectedIndex)
